@@ -400,7 +400,9 @@ WebActionFailed:
             frmMain.txtDownloadTo.Text = System.IO.Directory.GetCurrentDirectory()
             Status_Text.Text = "Status: Downloading bukkit. Please wait"
             frmMain.Show()
+            frmMain.Activate()
             Do While Donedownloading = False
+                Application.DoEvents()
                 System.Threading.Thread.Sleep(25)
             Loop
             If Not System.IO.File.Exists(Run2) Then
@@ -458,7 +460,7 @@ WebActionFailed:
                 Me.Refresh()
             End If
         Else
-            MsgBox("Found another server.properties! Delete the old one first!", "Whoops")
+            MsgBox("Found another server.properties! Delete the old one first!", , "Whoops")
             Status_Text.Text = "Status: Found old server.properties! Please delete"
             alreadyworking = False
         End If
