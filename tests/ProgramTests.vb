@@ -1,0 +1,153 @@
+''' <summary>
+''' The start, the update check, Generate with its download, the information box and the topic link,
+''' through the program's own forms, against the update-server stand-in on 127.0.0.1.
+''' </summary>
+<Collection("UI")>
+Public Class ProgramTests
+    Implements IDisposable
+
+    Public Sub New()
+        UseStandIn()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Run(AddressOf CloseAll)
+    End Sub
+
+    <Fact>
+    Public Sub StartOpensTheMainWindowWithItsTitle()
+        Dim title As String = Nothing
+        Ui.Run(Sub()
+                   Using watcher As New Windows.Forms.Timer With {.Interval = 50}
+                       AddHandler watcher.Tick, Sub()
+                                                    Dim main = Application.OpenForms.OfType(Of menual)().FirstOrDefault()
+                                                    If main IsNot Nothing AndAlso main.Visible Then
+                                                        title = main.Text
+                                                        main.Close()
+                                                    End If
+                                                End Sub
+                       watcher.Start()
+                       GetType(menual).Assembly.EntryPoint.Invoke(Nothing, {New String() {}})
+                   End Using
+               End Sub)
+        Assert.Equal("Bukkit configurator 2.0.3.1", title)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateCheckThatReachesTheServerIsIdleAndEnablesTheButtons()
+        Ui.Run(Sub()
+                   Dim form = ShownMainWindow()
+                   Assert.Equal("Status: Idle", form.Status_Text.Text)
+                   WaitFor(Function() form.Button1.Enabled AndAlso form.Information.Enabled AndAlso form.TopicLink.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateCheckWithoutTheServerWarnsAndKeepsTheButtonsDisabled()
+        Dim nobody As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        nobody.Start()
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & CType(nobody.LocalEndpoint, IPEndPoint).Port)
+        nobody.Stop()
+        Ui.Run(Sub()
+                   Dim form = ShownMainWindow()
+                   Assert.Equal("Status: WARNING! Can't connect to update server - Internet down?", form.Status_Text.Text)
+                   Assert.False(form.Button1.Enabled OrElse form.Information.Enabled OrElse form.TopicLink.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GenerateWritesTheFilesAndDownloadsTheJar()
+        Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(folder)
+        Dim before = Directory.GetCurrentDirectory()
+        Directory.SetCurrentDirectory(folder)
+        Try
+            Ui.Run(Sub()
+                       Dim form = ShownMainWindow()
+                       WaitFor(Function() form.Button1.Enabled)
+                       form.Motd.Text = "Test server"
+                       form.WhiteListButton.Text = "Whitelist: Enabled"
+                       menual.Whitelist_list = "alice" & vbCrLf & "bob"
+                       menual.Operator_list = "alice"
+                       form.memmen.Checked = True
+                       form.memamount.Text = "2000"
+                       Dim boxes = MessageBoxesOf(Sub() form.Button1.PerformClick())
+                       Assert.Empty(boxes)
+                   End Sub)
+            Dim properties = File.ReadAllLines(Path.Combine(folder, "server.properties"))
+            Assert.Contains("motd=Test server", properties)
+            Assert.Contains("white-list=True", properties)
+            Assert.Contains("server-port=25565", properties)
+            Assert.Contains("view-distance=10", properties)
+            Assert.Contains("difficulty=1", properties)
+            Assert.Contains("spawn-protection=16", properties)
+            Assert.Equal("alice" & vbCrLf & "bob", File.ReadAllText(Path.Combine(folder, "whitelist.txt")))
+            Assert.Equal(File.ReadAllBytes(Path.Combine(ServedFolder, "bukkitconf", "craftbukkit.jar")), File.ReadAllBytes(Path.Combine(folder, "craftbukkit.jar")))
+            Assert.Equal("java -server -Xmx2000M -Xms1000M -jar craftbukkit.jar", File.ReadAllText(Path.Combine(folder, "run.bat")))
+            Assert.Equal("alice", File.ReadAllText(Path.Combine(folder, "op.txt")))
+        Finally
+            Directory.SetCurrentDirectory(before)
+            menual.Whitelist_list = ""
+            menual.Operator_list = ""
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FailedDownloadIsReportedAndNotCompleted()
+        Dim downloader As New WebFileDownloader()
+        Dim failure As Exception = Nothing
+        Dim completed = False
+        AddHandler downloader.FileDownloadFailed, Sub(ex) failure = ex
+        AddHandler downloader.FileDownloadComplete, Sub() completed = True
+        downloader.DownloadFileWithProgress("http://www.renvitor.example/bukkitconf/missing.jar", Path.GetTempFileName())
+        Assert.Contains("404", failure.Message)
+        Assert.False(completed)
+    End Sub
+
+    <Fact>
+    Public Sub FileSizesAreShortAndReadable()
+        Assert.Equal("512 bytes", WebFileDownloader.FormatFileSize(512))
+        Assert.Equal((1.5).ToString("0.00") & " KB", WebFileDownloader.FormatFileSize(1536))
+        Assert.Equal((3).ToString("0.00") & " MB", WebFileDownloader.FormatFileSize(3 * 1024 * 1024))
+    End Sub
+
+    <Fact>
+    Public Sub InformationShowsTheServersFiles()
+        Dim boxes As List(Of String) = Nothing
+        Ui.Run(Sub()
+                   Dim form = ShownMainWindow()
+                   WaitFor(Function() form.Information.Enabled)
+                   boxes = MessageBoxesOf(Sub() form.Information.PerformClick())
+               End Sub)
+        Dim box = Assert.Single(boxes)
+        Assert.StartsWith("Variable information|Downloading file location: http://www.renvitor.example/bukkitconf/craftbukkit.jar", box)
+        Assert.Contains("run.bat uses: craftbukkit.jar", box)
+        Assert.Contains("Last tested minecraft version: 1.4.7", box)
+        Assert.Contains("Topic Location: http://www.minecraftforum.example/topic/", box)
+        Assert.Contains("Sample developer message", box)
+    End Sub
+
+    <Fact>
+    Public Sub TopicLinkRefusesJavascriptAndNonHttpLinks()
+        Dim topicFile = Path.Combine(ServedFolder, "bukkitconf", "topic.location")
+        Dim sample = File.ReadAllText(topicFile)
+        Try
+            Dim boxes As New List(Of String)
+            Ui.Run(Sub()
+                       Dim form = ShownMainWindow()
+                       WaitFor(Function() form.TopicLink.Enabled)
+                       Dim click = Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                       Invoke(form.TopicLink, {New LinkLabelLinkClickedEventArgs(form.TopicLink.Links(0))})
+                       File.WriteAllText(topicFile, "http://www.minecraftforum.example/topic/1?javascript:alert(1)")
+                       boxes.AddRange(MessageBoxesOf(click))
+                       File.WriteAllText(topicFile, "ftp://www.minecraftforum.example/topic/1")
+                       boxes.AddRange(MessageBoxesOf(click))
+                   End Sub)
+            Assert.Equal({"Serious securty issue!|Got javascript link! Virus? Not opened for your own safty!",
+                          "Securty issue|Got wrong topic location! Not opened for your own safty!"}, boxes)
+        Finally
+            File.WriteAllText(topicFile, sample)
+        End Try
+    End Sub
+
+End Class
