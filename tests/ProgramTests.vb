@@ -71,7 +71,8 @@ Public Class ProgramTests
                        menual.Operator_list = "alice"
                        form.memmen.Checked = True
                        form.memamount.Text = "2000"
-                       Dim boxes = MessageBoxesOf(Sub() form.Button1.PerformClick())
+                       Dim boxes As New List(Of String)
+                       CloseMessageBoxes(boxes, Sub() form.Button1.PerformClick())
                        Assert.Empty(boxes)
                    End Sub)
             Dim properties = File.ReadAllLines(Path.Combine(folder, "server.properties"))
@@ -93,15 +94,22 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub FailedDownloadIsReportedAndNotCompleted()
-        Dim downloader As New WebFileDownloader()
-        Dim failure As Exception = Nothing
-        Dim completed = False
-        AddHandler downloader.FileDownloadFailed, Sub(ex) failure = ex
-        AddHandler downloader.FileDownloadComplete, Sub() completed = True
-        downloader.DownloadFileWithProgress("http://www.renvitor.example/bukkitconf/missing.jar", Path.GetTempFileName())
-        Assert.Contains("404", failure.Message)
-        Assert.False(completed)
+    Public Sub FailedDownloadShowsTheErrorAndDoesNotComplete()
+        menual.Donedownloading = False
+        Dim boxes As New List(Of String)
+        Ui.Run(Sub()
+                   Dim downloader = Global.Bukkit_Configurator_ReBuIlD_.My.MyProject.Forms.frmMain
+                   downloader.txtURL.Text = "http://www.renvitor.example/bukkitconf/missing.jar"
+                   downloader.txtDownloadTo.Text = Path.GetTempPath()
+                   CloseMessageBoxes(boxes, Sub()
+                                                downloader.Show()
+                                                downloader.Activate()
+                                                WaitFor(Function() boxes.Count > 0)
+                                            End Sub)
+               End Sub)
+        Assert.StartsWith("|An error has occured during download: ", boxes.Single())
+        Assert.Contains("404", boxes.Single())
+        Assert.False(menual.Donedownloading)
     End Sub
 
     <Fact>
@@ -113,11 +121,11 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub InformationShowsTheServersFiles()
-        Dim boxes As List(Of String) = Nothing
+        Dim boxes As New List(Of String)
         Ui.Run(Sub()
                    Dim form = ShownMainWindow()
                    WaitFor(Function() form.Information.Enabled)
-                   boxes = MessageBoxesOf(Sub() form.Information.PerformClick())
+                   CloseMessageBoxes(boxes, Sub() form.Information.PerformClick())
                End Sub)
         Dim box = Assert.Single(boxes)
         Assert.StartsWith("Variable information|Downloading file location: http://www.renvitor.example/bukkitconf/craftbukkit.jar", box)
@@ -139,9 +147,9 @@ Public Class ProgramTests
                        Dim click = Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
                                        Invoke(form.TopicLink, {New LinkLabelLinkClickedEventArgs(form.TopicLink.Links(0))})
                        File.WriteAllText(topicFile, "http://www.minecraftforum.example/topic/1?javascript:alert(1)")
-                       boxes.AddRange(MessageBoxesOf(click))
+                       CloseMessageBoxes(boxes, click)
                        File.WriteAllText(topicFile, "ftp://www.minecraftforum.example/topic/1")
-                       boxes.AddRange(MessageBoxesOf(click))
+                       CloseMessageBoxes(boxes, click)
                    End Sub)
             Assert.Equal({"Serious securty issue!|Got javascript link! Virus? Not opened for your own safty!",
                           "Securty issue|Got wrong topic location! Not opened for your own safty!"}, boxes)

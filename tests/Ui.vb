@@ -92,11 +92,10 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs the action while a timer closes each message box it shows, and returns the boxes as
+    ''' Runs the action while a timer closes each message box it shows, adding the boxes to shown as
     ''' "caption|text".
     ''' </summary>
-    Function MessageBoxesOf(ByVal action As Action) As List(Of String)
-        Dim shown As New List(Of String)
+    Sub CloseMessageBoxes(ByVal shown As List(Of String), ByVal action As Action)
         Using closer As New Windows.Forms.Timer With {.Interval = 50}
             AddHandler closer.Tick, Sub()
                                         For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
@@ -108,8 +107,7 @@ Friend Module Ui
             closer.Start()
             action()
         End Using
-        Return shown
-    End Function
+    End Sub
 
     ''' <summary>True when the box's KeyPress handlers refuse the character.</summary>
     Function Refuses(ByVal box As Control, ByVal key As Char) As Boolean
