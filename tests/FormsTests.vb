@@ -3,17 +3,7 @@
 ''' </summary>
 <Collection("UI")>
 Public Class FormsTests
-    Implements IDisposable
-
-    Public Sub New()
-        UseStandIn()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Run(AddressOf CloseAll)
-        menual.Whitelist_list = ""
-        menual.Operator_list = ""
-    End Sub
+    Inherits UiTests
 
     <Fact>
     Public Sub MemoryCalculatorComputesLiveAndSetsTheMainWindow()

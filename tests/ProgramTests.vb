@@ -4,15 +4,7 @@
 ''' </summary>
 <Collection("UI")>
 Public Class ProgramTests
-    Implements IDisposable
-
-    Public Sub New()
-        UseStandIn()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Run(AddressOf CloseAll)
-    End Sub
+    Inherits UiTests
 
     <Fact>
     Public Sub StartOpensTheMainWindowWithItsTitle()
@@ -88,8 +80,6 @@ Public Class ProgramTests
             Assert.Equal("alice", File.ReadAllText(Path.Combine(folder, "op.txt")))
         Finally
             Directory.SetCurrentDirectory(before)
-            menual.Whitelist_list = ""
-            menual.Operator_list = ""
         End Try
     End Sub
 

@@ -7,6 +7,21 @@
 Public Class UiCollection
 End Class
 
+''' <summary>Each test starts with the stand-in and ends with every form closed and the lists empty.</summary>
+Public MustInherit Class UiTests
+    Implements IDisposable
+
+    Public Sub New()
+        UseStandIn()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Run(AddressOf CloseAll)
+        menual.Whitelist_list = ""
+        menual.Operator_list = ""
+    End Sub
+End Class
+
 Friend Module Ui
 
     Private ReadOnly work As New BlockingCollection(Of Action)
