@@ -25,7 +25,7 @@ End Class
 Friend Module Ui
 
     Private ReadOnly work As New BlockingCollection(Of Action)
-    Private ReadOnly thread As Thread = StartThread()
+    Private ReadOnly uiThread As Thread = StartThread()
     Private server As UpdateServer.UpdateServer
     Private stuck As Boolean
 
@@ -46,21 +46,21 @@ Friend Module Ui
 
     ''' <summary>Runs the action on the UI thread and waits for it, a minute at most.</summary>
     Sub Run(ByVal action As Action)
+        If stuck Then Throw New TimeoutException("the UI thread is stuck")
         Dim failure As ExceptionDispatchInfo = Nothing
-        Using done As New ManualResetEventSlim()
-            work.Add(Sub()
-                         Try
-                             action()
-                         Catch ex As Exception
-                             failure = ExceptionDispatchInfo.Capture(ex)
-                         End Try
-                         done.Set()
-                     End Sub)
-            If stuck OrElse Not done.Wait(TimeSpan.FromSeconds(60)) Then
-                stuck = True
-                Throw New TimeoutException("the UI thread is stuck")
-            End If
-        End Using
+        Dim done As New ManualResetEventSlim()
+        work.Add(Sub()
+                     Try
+                         action()
+                     Catch ex As Exception
+                         failure = ExceptionDispatchInfo.Capture(ex)
+                     End Try
+                     done.Set()
+                 End Sub)
+        If Not done.Wait(TimeSpan.FromSeconds(60)) Then
+            stuck = True
+            Throw New TimeoutException("the UI thread is stuck")
+        End If
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
