@@ -81,8 +81,8 @@ Friend Module Ui
     Sub UseStandIn()
         If server Is Nothing Then
             ServedFolder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+            Directory.CreateDirectory(Path.Combine(ServedFolder, "bukkitconf"))
             For Each file In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "files", "bukkitconf"))
-                Directory.CreateDirectory(Path.Combine(ServedFolder, "bukkitconf"))
                 System.IO.File.Copy(file, Path.Combine(ServedFolder, "bukkitconf", Path.GetFileName(file)))
             Next
             server = New UpdateServer.UpdateServer(ServedFolder, 0)
