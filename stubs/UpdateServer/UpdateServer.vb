@@ -29,20 +29,11 @@ Public Class UpdateServer
         End Get
     End Property
 
-    Public Sub [Stop]()
-        listener.Stop()
-    End Sub
-
     Private Sub AcceptAll()
-        Try
-            Do
-                Dim client As TcpClient = listener.AcceptTcpClient()
-                ThreadPool.QueueUserWorkItem(Sub(state) Serve(client))
-            Loop
-        Catch ex As SocketException
-            ' The listener was stopped.
-        Catch ex As ObjectDisposedException
-        End Try
+        Do
+            Dim client As TcpClient = listener.AcceptTcpClient()
+            ThreadPool.QueueUserWorkItem(Sub(state) Serve(client))
+        Loop
     End Sub
 
     Private Sub Serve(ByVal client As TcpClient)
