@@ -137,6 +137,7 @@ Public Class menual
         Dim reply As System.IO.Stream = resp.GetResponseStream()
         sr = New System.IO.StreamReader(reply)
         VersionOnline = sr.ReadLine.ToString
+        sr.Close()
         Dim VersionNew As String
         VersionNew = VersionOnline
         If VersionNew > updatestring Then
@@ -150,6 +151,7 @@ Public Class menual
             sr2 = New System.IO.StreamReader(reply2)
             Dim VersionOnline1 As String
             VersionOnline1 = sr2.ReadLine.ToString
+            sr2.Close()
             'Change notice check
 
             Dim req1 As System.Net.WebRequest
@@ -162,6 +164,7 @@ Public Class menual
             sr1 = New System.IO.StreamReader(reply1)
             Dim VersionOnline2 As String
             VersionOnline2 = sr1.ReadToEnd.ToString
+            sr1.Close()
 
             Dim VersionNewName As String
             VersionNewName = VersionOnline1
@@ -396,6 +399,7 @@ WebActionFailed:
             Dim reply As System.IO.Stream = resp.GetResponseStream()
             sr = New System.IO.StreamReader(reply)
             downloadurl = sr.ReadLine.ToString
+            sr.Close()
             frmMain.txtURL.Text = downloadurl
             frmMain.txtDownloadTo.Text = System.IO.Directory.GetCurrentDirectory()
             Status_Text.Text = "Status: Downloading bukkit. Please wait"
@@ -437,6 +441,7 @@ WebActionFailed:
                 Dim reply6 As System.IO.Stream = resp6.GetResponseStream()
                 sr6 = New System.IO.StreamReader(reply6)
                 bukkitline = sr6.ReadLine.ToString
+                sr6.Close()
                 Writingrun.Write(Java_path & " -server -Xmx" & Memory_real & "M " & "-Xms" & Memory_real_2 & "M " & "-jar " & bukkitline)
                 Writingrun.Close()
                 ' the op list
@@ -488,6 +493,7 @@ WebActionFailed:
         sr = New System.IO.StreamReader(reply)
         Dim topic As String
         topic = sr.ReadLine.ToString
+        sr.Close()
         If topic.Contains("javascript") Then
             MsgBox("Got javascript link! Virus? Not opened for your own safty!", MsgBoxStyle.Critical, "Serious securty issue!")
         ElseIf topic.Contains("http://") Then
@@ -516,6 +522,7 @@ WebActionFailed:
         Dim reply As System.IO.Stream = resp.GetResponseStream()
         sr = New System.IO.StreamReader(reply)
         Developmessage = sr.ReadLine.ToString
+        sr.Close()
         Dim req1 As System.Net.WebRequest
         req1 = System.Net.WebRequest.Create("http://www.renvitor.example/bukkitconf/bukkit.last")
         Dim resp1 As System.Net.WebResponse
@@ -524,6 +531,7 @@ WebActionFailed:
         Dim reply1 As System.IO.Stream = resp1.GetResponseStream()
         sr1 = New System.IO.StreamReader(reply1)
         message = sr1.ReadLine.ToString
+        sr1.Close()
         Dim req2 As System.Net.WebRequest
         req2 = System.Net.WebRequest.Create("http://www.renvitor.example/bukkitconf/file.name")
         Dim resp2 As System.Net.WebResponse
@@ -532,6 +540,7 @@ WebActionFailed:
         Dim reply2 As System.IO.Stream = resp2.GetResponseStream()
         sr2 = New System.IO.StreamReader(reply2)
         filename = sr2.ReadLine.ToString
+        sr2.Close()
         Dim req3 As System.Net.WebRequest
         req3 = System.Net.WebRequest.Create("http://www.renvitor.example/bukkitconf/lastmc.check")
         Dim resp3 As System.Net.WebResponse
@@ -540,6 +549,7 @@ WebActionFailed:
         Dim reply3 As System.IO.Stream = resp3.GetResponseStream()
         sr3 = New System.IO.StreamReader(reply3)
         mcver = sr3.ReadLine.ToString
+        sr3.Close()
         Dim req4 As System.Net.WebRequest
         req4 = System.Net.WebRequest.Create("http://www.renvitor.example/bukkitconf/topic.location")
         Dim resp4 As System.Net.WebResponse
@@ -549,6 +559,7 @@ WebActionFailed:
         sr4 = New System.IO.StreamReader(reply4)
         Dim topic As String
         topic = sr4.ReadLine.ToString
+        sr4.Close()
         If topic.Length > 130 Then
             topic = "Topic longer then 130 characters!"
         End If

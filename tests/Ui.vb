@@ -76,7 +76,7 @@ Friend Module Ui
 
     ''' <summary>
     ''' Starts the update-server stand-in on 127.0.0.1 over a copy of its sample files, and points the
-    ''' program's requests at it as the start command's http_proxy and App.config's connection limit do.
+    ''' program's requests at it as the start command's http_proxy does.
     ''' </summary>
     Sub UseStandIn()
         If server Is Nothing Then
@@ -86,7 +86,6 @@ Friend Module Ui
                 System.IO.File.Copy(file, Path.Combine(ServedFolder, "bukkitconf", Path.GetFileName(file)))
             Next
             server = New UpdateServer.UpdateServer(ServedFolder, 0)
-            ServicePointManager.DefaultConnectionLimit = 100
         End If
         WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & server.Port)
     End Sub
