@@ -2,6 +2,7 @@
 ' It listens on 127.0.0.1 only and serves the files of a folder by the request URL's path, 404
 ' where there is none. The program reaches it as its HTTP proxy, so requests come in proxy form
 ' ("GET http://www.renvitor.example/bukkitconf/Last.ver HTTP/1.1"); plain paths are served too.
+' Each answer closes its connection; Mono reads that from Proxy-Connection when it talks to a proxy.
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -57,7 +58,8 @@ Public Class UpdateServer
             End If
             Console.WriteLine(status & " " & target)
             Dim head As Byte() = Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf &
-                "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf &
+                "Proxy-Connection: close" & vbCrLf & vbCrLf)
             stream.Write(head, 0, head.Length)
             stream.Write(body, 0, body.Length)
         End Using
