@@ -101,6 +101,8 @@ Public Class frmMain
 
     Private Sub _Downloader_FileDownloadFailed(ByVal ex As System.Exception) Handles _Downloader.FileDownloadFailed
         MessageBox.Show("An error has occured during download: " + ex.Message)
+        menual.Donedownloading = True
+        Close()
     End Sub
 
     Private Sub _Downloader_AmountDownloadedChanged(ByVal iNewProgress As Long) Handles _Downloader.AmountDownloadedChanged
@@ -137,6 +139,8 @@ Public Class frmMain
 
                 MessageBox.Show("Something went wrong with saving!", _
                     "Error", MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+                menual.Donedownloading = True
+                Close()
                 Exit Sub
             End If
 

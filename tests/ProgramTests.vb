@@ -84,11 +84,12 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub FailedDownloadShowsTheErrorAndDoesNotComplete()
+    Public Sub FailedDownloadShowsTheErrorAndEndsTheWait()
         menual.Donedownloading = False
         Dim boxes As New List(Of String)
+        Dim downloader As frmMain = Nothing
         Ui.Run(Sub()
-                   Dim downloader = Global.Bukkit_Configurator_ReBuIlD_.My.MyProject.Forms.frmMain
+                   downloader = Global.Bukkit_Configurator_ReBuIlD_.My.MyProject.Forms.frmMain
                    downloader.txtURL.Text = "http://www.renvitor.example/bukkitconf/missing.jar"
                    downloader.txtDownloadTo.Text = Path.GetTempPath()
                    CloseMessageBoxes(boxes, Sub()
@@ -99,7 +100,8 @@ Public Class ProgramTests
                End Sub)
         Assert.StartsWith("|An error has occured during download: ", boxes.Single())
         Assert.Contains("404", boxes.Single())
-        Assert.False(menual.Donedownloading)
+        Assert.True(menual.Donedownloading)
+        Assert.False(downloader.Visible)
     End Sub
 
     <Fact>
