@@ -387,7 +387,10 @@ WebActionFailed:
                 End If
 
             Else
-                MsgBox("whitelist.txt still exists! Ignoring whitelist settings!", MsgBoxStyle.Critical, "I'm sorry.. But")
+                MsgBox("Found another server.properties! Delete the old one first!", , "Whoops")
+                Status_Text.Text = "Status: Found old server.properties! Please delete"
+                alreadyworking = False
+                Exit Sub
             End If
             Status_Text.Text = "Status: Getting bukkit download location"
             Me.Refresh()
@@ -403,6 +406,7 @@ WebActionFailed:
             frmMain.txtURL.Text = downloadurl
             frmMain.txtDownloadTo.Text = System.IO.Directory.GetCurrentDirectory()
             Status_Text.Text = "Status: Downloading bukkit. Please wait"
+            Donedownloading = False
             frmMain.Show()
             frmMain.Activate()
             Do While Donedownloading = False
@@ -465,9 +469,7 @@ WebActionFailed:
                 Me.Refresh()
             End If
         Else
-            MsgBox("Found another server.properties! Delete the old one first!", , "Whoops")
-            Status_Text.Text = "Status: Found old server.properties! Please delete"
-            alreadyworking = False
+            MsgBox("Still generating! Please wait.", , "Whoops")
         End If
     End Sub
 

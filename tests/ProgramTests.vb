@@ -49,13 +49,11 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub GenerateWritesTheFilesAndDownloadsTheJar()
-        Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(folder)
-        Dim before = Directory.GetCurrentDirectory()
-        Directory.SetCurrentDirectory(folder)
-        Try
+        InNewFolder(Sub(folder)
+            Dim form As menual = Nothing
+            Dim boxes As New List(Of String)
             Ui.Run(Sub()
-                       Dim form = ShownMainWindow()
+                       form = ShownMainWindow()
                        WaitFor(Function() form.Button1.Enabled)
                        form.Motd.Text = "Test server"
                        form.WhiteListButton.Text = "Whitelist: Enabled"
@@ -63,10 +61,18 @@ Public Class ProgramTests
                        menual.Operator_list = "alice"
                        form.memmen.Checked = True
                        form.memamount.Text = "2000"
-                       Dim boxes As New List(Of String)
+                       ' Generate is clicked twice more while it downloads.
+                       Dim downloader = Global.Bukkit_Configurator_ReBuIlD_.My.MyProject.Forms.frmMain
+                       Dim clickAgain As EventHandler = Nothing
+                       clickAgain = Sub(s, ev)
+                                        RemoveHandler downloader.Activated, clickAgain
+                                        form.Button1.PerformClick()
+                                        form.Button1.PerformClick()
+                                    End Sub
+                       AddHandler downloader.Activated, clickAgain
                        CloseMessageBoxes(boxes, Sub() form.Button1.PerformClick())
-                       Assert.Empty(boxes)
                    End Sub)
+            Assert.Equal({"Whoops|Still generating! Please wait.", "Whoops|Still generating! Please wait."}, boxes)
             Dim properties = File.ReadAllLines(Path.Combine(folder, "server.properties"))
             Assert.Contains("motd=Test server", properties)
             Assert.Contains("white-list=True", properties)
@@ -78,9 +84,24 @@ Public Class ProgramTests
             Assert.Equal(File.ReadAllBytes(Path.Combine(ServedFolder, "bukkitconf", "craftbukkit.jar")), File.ReadAllBytes(Path.Combine(folder, "craftbukkit.jar")))
             Assert.Equal("java -server -Xmx2000M -Xms1000M -jar craftbukkit.jar", File.ReadAllText(Path.Combine(folder, "run.bat")))
             Assert.Equal("alice", File.ReadAllText(Path.Combine(folder, "op.txt")))
-        Finally
-            Directory.SetCurrentDirectory(before)
-        End Try
+
+            ' Now server.properties is there: Generate stops and downloads nothing.
+            File.Delete(Path.Combine(folder, "craftbukkit.jar"))
+            boxes.Clear()
+            Ui.Run(Sub()
+                       CloseMessageBoxes(boxes, Sub() form.Button1.PerformClick())
+                       Assert.Empty(Application.OpenForms.OfType(Of frmMain)())
+                   End Sub)
+            Assert.Equal({"Whoops|Found another server.properties! Delete the old one first!"}, boxes)
+            Assert.False(File.Exists(Path.Combine(folder, "craftbukkit.jar")))
+
+            ' With the old files gone, a second Generate waits for its download again.
+            For Each name In {"server.properties", "whitelist.txt", "run.bat", "op.txt"}
+                File.Delete(Path.Combine(folder, name))
+            Next
+            Ui.Run(Sub() form.Button1.PerformClick())
+            Assert.True(File.Exists(Path.Combine(folder, "craftbukkit.jar")))
+        End Sub)
     End Sub
 
     <Fact>

@@ -90,6 +90,19 @@ Friend Module Ui
         WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & server.Port)
     End Sub
 
+    ''' <summary>Runs the test in a new, empty current folder, which it is given.</summary>
+    Sub InNewFolder(ByVal test As Action(Of String))
+        Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(folder)
+        Dim before = Directory.GetCurrentDirectory()
+        Directory.SetCurrentDirectory(folder)
+        Try
+            test(folder)
+        Finally
+            Directory.SetCurrentDirectory(before)
+        End Try
+    End Sub
+
     ''' <summary>The main window, fresh, shown, with its update check done.</summary>
     Function ShownMainWindow() As menual
         Dim form As menual = Global.Bukkit_Configurator_ReBuIlD_.My.MyProject.Forms.menual
