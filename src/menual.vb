@@ -202,7 +202,7 @@ WebActionFailed:
             'Main code
             Dim serverproperties1 As String = "server.properties"
             Dim Memory_real As String
-            If memmen.Checked = False Then
+            If memmen.Checked = False Or memamount.Text = "" Then
                 If mem.Value = 0 Then
                     Memory_real = "512"
                 ElseIf mem.Value = 1 Then
@@ -228,10 +228,10 @@ WebActionFailed:
             If Not System.IO.File.Exists(serverproperties1) Then
                 'Generating the server.properties file
                 Status_Text.Text = "Status: Generating server.properties"
-                If Protection.Text > 32 Then
+                If Val(Protection.Text) > 32 Then
                     MsgBox("Spawn protection is higher then 32! We do not recommend this.", MsgBoxStyle.Information, "Protection...")
                 End If
-                If Build_Height.Text > 512 Then
+                If Val(Build_Height.Text) > 512 Then
                     MsgBox("Build height is higher then 512, We do not recommend this.", MsgBoxStyle.Information, "Above the coulds")
                 End If
 
@@ -351,7 +351,7 @@ WebActionFailed:
                 End If
                 file.WriteLine("generate-structures=" & Structure_setting)
                 Dim ViewDistanceSetting As String
-                If View_Distance.Text > 14 Then
+                If Val(View_Distance.Text) > 14 Then
                     ViewDistanceSetting = 14
                     MsgBox("View Distance was too high! Set to 14", MsgBoxStyle.Critical, "Its too damn high!")
                 Else

@@ -105,6 +105,26 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
+    Public Sub GenerateTakesEmptyNumberFieldsAndAnEmptyManualMemory()
+        InNewFolder(Sub(folder)
+            Ui.Run(Sub()
+                       Dim form = ShownMainWindow()
+                       WaitFor(Function() form.Button1.Enabled)
+                       form.Protection.Text = ""
+                       form.Build_Height.Text = ""
+                       form.View_Distance.Text = ""
+                       form.memmen.Checked = True
+                       form.Button1.PerformClick()
+                   End Sub)
+            Dim properties = File.ReadAllLines(Path.Combine(folder, "server.properties"))
+            Assert.Contains("spawn-protection=", properties)
+            Assert.Contains("max-build-height=", properties)
+            Assert.Contains("view-distance=", properties)
+            Assert.Equal("java -server -Xmx1536M -Xms768M -jar craftbukkit.jar", File.ReadAllText(Path.Combine(folder, "run.bat")))
+        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FailedDownloadShowsTheErrorAndEndsTheWait()
         menual.Donedownloading = False
         Dim boxes As New List(Of String)
