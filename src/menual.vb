@@ -220,7 +220,7 @@ WebActionFailed:
                 ElseIf mem.Value = 7 Then
                     Memory_real = "4096"
                 ElseIf mem.Value = 8 Then
-                    Memory_real = "4609"
+                    Memory_real = "4608"
                 End If
             Else
                 Memory_real = memamount.Text
@@ -415,7 +415,6 @@ WebActionFailed:
             Loop
             If Not System.IO.File.Exists(Run2) Then
                 Dim Writingrun As System.IO.StreamWriter
-                Writingrun = New System.IO.StreamWriter(Run2)
 
                 Dim Memory_real_2 As String
                 Memory_real_2 = Math.Floor(Memory_real / 2)
@@ -446,6 +445,7 @@ WebActionFailed:
                 sr6 = New System.IO.StreamReader(reply6)
                 bukkitline = sr6.ReadLine.ToString
                 sr6.Close()
+                Writingrun = New System.IO.StreamWriter(Run2)
                 Writingrun.Write(Java_path & " -server -Xmx" & Memory_real & "M " & "-Xms" & Memory_real_2 & "M " & "-jar " & bukkitline)
                 Writingrun.Close()
                 ' the op list
