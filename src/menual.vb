@@ -9,7 +9,7 @@ Public Class menual
     Dim updatecheck As Thread = New Thread(AddressOf updateandstuff)
     Dim statustext As String = "%Status%"
     Dim updatechkdone As Boolean = False
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memmen.CheckedChanged
+    Private Sub memmen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memmen.CheckedChanged
         If memmen.CheckState = CheckState.Checked Then
             memamount.Enabled = True
             mem.Enabled = False
@@ -117,7 +117,7 @@ Public Class menual
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WhiteListButton.Click
+    Private Sub WhiteListButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WhiteListButton.Click
         Whitelist_Settings.Show()
     End Sub
 
@@ -194,7 +194,7 @@ WebActionFailed:
         Memory_form.Show()
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim Run2 As String = "run.bat"
         Dim downloadurl As String
         If alreadyworking = False Then
