@@ -4,7 +4,7 @@ Public Class menual
     Public Shared Operator_list As String = ""
     Public Shared Donedownloading As Boolean = False
     Dim VersionNameOld As String = "2.0.3.1"
-    Dim updatestring As Integer = 5
+    Dim VersionOld As Integer = 5
     Dim alreadyworking As Boolean = False
     Dim updatecheck As Thread = New Thread(AddressOf updateandstuff)
     Dim statustext As String = "%Status%"
@@ -127,7 +127,7 @@ Public Class menual
 
     Sub updateandstuff()
         statustext = "Status: Checking for updates! Can take up to 10 seconds."
-        Dim VersionOnline As String
+        Dim VersionNew As String
         Dim req As System.Net.WebRequest
         req = System.Net.WebRequest.Create("http://www.renvitor.example/bukkitconf/Last.ver")
         On Error GoTo WebActionFailed
@@ -136,11 +136,9 @@ Public Class menual
         Dim sr As System.IO.StreamReader
         Dim reply As System.IO.Stream = resp.GetResponseStream()
         sr = New System.IO.StreamReader(reply)
-        VersionOnline = sr.ReadLine.ToString
+        VersionNew = sr.ReadLine.ToString
         sr.Close()
-        Dim VersionNew As String
-        VersionNew = VersionOnline
-        If VersionNew > updatestring Then
+        If VersionNew > VersionOld Then
             Dim req2 As System.Net.WebRequest
             req2 = System.Net.WebRequest.Create("http://www.renvitor.example/bukkitconf/ver.name")
             On Error GoTo WebActionFailed
@@ -149,8 +147,8 @@ Public Class menual
             Dim sr2 As System.IO.StreamReader
             Dim reply2 As System.IO.Stream = resp2.GetResponseStream()
             sr2 = New System.IO.StreamReader(reply2)
-            Dim VersionOnline1 As String
-            VersionOnline1 = sr2.ReadLine.ToString
+            Dim VersionNewName As String
+            VersionNewName = sr2.ReadLine.ToString
             sr2.Close()
             'Change notice check
 
@@ -162,14 +160,12 @@ Public Class menual
             Dim sr1 As System.IO.StreamReader
             Dim reply1 As System.IO.Stream = resp1.GetResponseStream()
             sr1 = New System.IO.StreamReader(reply1)
-            Dim VersionOnline2 As String
-            VersionOnline2 = sr1.ReadToEnd.ToString
+            Dim ChangeNotice As String
+            ChangeNotice = sr1.ReadToEnd.ToString
             sr1.Close()
 
-            Dim VersionNewName As String
-            VersionNewName = VersionOnline1
             MsgBox("New version avalible! Please update!", MsgBoxStyle.Information, "New version!")
-            MsgBox(VersionOnline2)
+            MsgBox(ChangeNotice)
             statustext = "Status: Please update to [" & VersionNewName & "] You have: [" & VersionNameOld & "]"
         Else
             statustext = "Status: Idle"
