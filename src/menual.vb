@@ -191,12 +191,12 @@ WebActionFailed:
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim Run2 As String = "run.bat"
+        Dim Runbat As String = "run.bat"
         Dim downloadurl As String
         If alreadyworking = False Then
             alreadyworking = True
             'Main code
-            Dim serverproperties1 As String = "server.properties"
+            Dim serverproperties As String = "server.properties"
             Dim Memory_real As String
             If memmen.Checked = False Or memamount.Text = "" Then
                 If mem.Value = 0 Then
@@ -221,7 +221,7 @@ WebActionFailed:
             Else
                 Memory_real = memamount.Text
             End If
-            If Not System.IO.File.Exists(serverproperties1) Then
+            If Not System.IO.File.Exists(serverproperties) Then
                 'Generating the server.properties file
                 Status_Text.Text = "Status: Generating server.properties"
                 If Val(Protection.Text) > 32 Then
@@ -232,7 +232,7 @@ WebActionFailed:
                 End If
 
                 Dim file As System.IO.StreamWriter
-                file = New System.IO.StreamWriter(serverproperties1)
+                file = New System.IO.StreamWriter(serverproperties)
                 file.WriteLine("#Minecraft server properties")
                 file.WriteLine("#Generated with Bukkit Configurator " & VersionNameOld)
                 file.WriteLine("#Made by Solvafen")
@@ -307,19 +307,19 @@ WebActionFailed:
                     PvP = "False"
                 End If
                 file.WriteLine("pvp=" & PvP)
-                Dim Listformin As String
+                Dim Difficulty_setting As String
                 If ComboBox2.Text = "Easy" Then
-                    Listformin = "1"
+                    Difficulty_setting = "1"
                 ElseIf ComboBox2.Text = "Peacefull" Then
-                    Listformin = "0"
+                    Difficulty_setting = "0"
                 ElseIf ComboBox2.Text = "Normal" Then
-                    Listformin = "2"
+                    Difficulty_setting = "2"
                 ElseIf ComboBox2.Text = "Hard" Then
-                    Listformin = "3"
+                    Difficulty_setting = "3"
                 Else
-                    Listformin = "1"
+                    Difficulty_setting = "1"
                 End If
-                file.WriteLine("difficulty=" & Listformin)
+                file.WriteLine("difficulty=" & Difficulty_setting)
                 Dim gamemode As String
                 If ComboBox3.Text = "Survival" Then
                     gamemode = "0"
@@ -363,13 +363,13 @@ WebActionFailed:
                 If WhiteListauto = "True" Then
                     Status_Text.Text = "Status: Generating Whitelist"
                     Me.Refresh()
-                    Dim whitelist1 As String = "whitelist.txt"
-                    If System.IO.File.Exists(whitelist1) Then
+                    Dim whitelist As String = "whitelist.txt"
+                    If System.IO.File.Exists(whitelist) Then
                         MsgBox("whitelist.txt already exists! Remove whitelist.txt and press OK", MsgBoxStyle.Exclamation, "Warning!")
                     End If
-                    If Not System.IO.File.Exists(whitelist1) Then
+                    If Not System.IO.File.Exists(whitelist) Then
                         Dim file2 As System.IO.StreamWriter
-                        file2 = New System.IO.StreamWriter(whitelist1)
+                        file2 = New System.IO.StreamWriter(whitelist)
                         file2.Write(Whitelist_list)
                         file2.Close()
                     Else
@@ -378,7 +378,7 @@ WebActionFailed:
                 End If
                 Status_Text.Text = "Status: Generating Run.bat"
                 Me.Refresh()
-                If System.IO.File.Exists(Run2) Then
+                If System.IO.File.Exists(Runbat) Then
                     MsgBox("run.bat Already exists! Please remove! then press OK", MsgBoxStyle.Exclamation, "Warning!")
                 End If
 
@@ -409,11 +409,11 @@ WebActionFailed:
                 Application.DoEvents()
                 System.Threading.Thread.Sleep(25)
             Loop
-            If Not System.IO.File.Exists(Run2) Then
+            If Not System.IO.File.Exists(Runbat) Then
                 Dim Writingrun As System.IO.StreamWriter
 
-                Dim Memory_real_2 As String
-                Memory_real_2 = Math.Floor(Memory_real / 2)
+                Dim Memory_half As String
+                Memory_half = Math.Floor(Memory_real / 2)
                 Dim Java_path As String
                 If System.IO.File.Exists("D:\Program Files\Java\jre6\bin\java.exe") Then
                     Java_path = Chr(34) & "D:\Program Files\Java\jre6\bin\java.exe" & Chr(34)
@@ -441,17 +441,17 @@ WebActionFailed:
                 sr6 = New System.IO.StreamReader(reply6)
                 bukkitline = sr6.ReadLine.ToString
                 sr6.Close()
-                Writingrun = New System.IO.StreamWriter(Run2)
-                Writingrun.Write(Java_path & " -server -Xmx" & Memory_real & "M " & "-Xms" & Memory_real_2 & "M " & "-jar " & bukkitline)
+                Writingrun = New System.IO.StreamWriter(Runbat)
+                Writingrun.Write(Java_path & " -server -Xmx" & Memory_real & "M " & "-Xms" & Memory_half & "M " & "-jar " & bukkitline)
                 Writingrun.Close()
                 ' the op list
                 Status_Text.Text = "Status: Generating Operator list"
-                Dim Op_list As String = "op.txt"
-                If Not System.IO.File.Exists(Op_list) Then
-                    Dim Writingoperations As System.IO.StreamWriter
-                    Writingoperations = New System.IO.StreamWriter(Op_list)
-                    Writingoperations.Write(Operator_list)
-                    Writingoperations.Close()
+                Dim oplist As String = "op.txt"
+                If Not System.IO.File.Exists(oplist) Then
+                    Dim Writingoperators As System.IO.StreamWriter
+                    Writingoperators = New System.IO.StreamWriter(oplist)
+                    Writingoperators.Write(Operator_list)
+                    Writingoperators.Close()
                 Else
                     MsgBox("Op.txt already existed! Ignoring operator list", MsgBoxStyle.Exclamation, "Huston, We have an problem")
                 End If
