@@ -509,7 +509,7 @@ WebActionFailed:
     Private Sub Information_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Information.Click
         'Information loader
         Dim Developmessage As String
-        Dim message As String
+        Dim downloadurl As String
         Dim filename As String
         Dim mcver As String
         Dim req As System.Net.WebRequest
@@ -528,7 +528,7 @@ WebActionFailed:
         Dim sr1 As System.IO.StreamReader
         Dim reply1 As System.IO.Stream = resp1.GetResponseStream()
         sr1 = New System.IO.StreamReader(reply1)
-        message = sr1.ReadLine.ToString
+        downloadurl = sr1.ReadLine.ToString
         sr1.Close()
         Dim req2 As System.Net.WebRequest
         req2 = System.Net.WebRequest.Create("http://www.renvitor.example/bukkitconf/file.name")
@@ -561,7 +561,7 @@ WebActionFailed:
         If topic.Length > 130 Then
             topic = "Topic longer then 130 characters!"
         End If
-        MsgBox("Downloading file location: " & message & Chr(13) & Chr(13) & "run.bat uses: " & filename & Chr(13) & Chr(13) & "Last tested minecraft version: " & mcver & Chr(13) & Chr(13) & "Topic Location: " & topic & Chr(13) & Chr(13) & "(Personal) message from the developer: " & Chr(13) & Developmessage, MsgBoxStyle.Information, "Variable information")
+        MsgBox("Downloading file location: " & downloadurl & Chr(13) & Chr(13) & "run.bat uses: " & filename & Chr(13) & Chr(13) & "Last tested minecraft version: " & mcver & Chr(13) & Chr(13) & "Topic Location: " & topic & Chr(13) & Chr(13) & "(Personal) message from the developer: " & Chr(13) & Developmessage, MsgBoxStyle.Information, "Variable information")
     End Sub
 
     Private Sub StatusRefresh_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusRefresh.Tick
