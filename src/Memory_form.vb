@@ -4,11 +4,9 @@ Public Class Memory_form
     ''' Val turns an empty field into 0.
     ''' </summary>
     Private Sub Players_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Players.TextChanged
-        Dim reserved As String = 200
+        Dim reserved As Integer = 200
         Dim Cplayers As Integer = Val(Players.Text)
         Dim Plugs As Integer = Val(Plugins.Text)
-        ' reserved is a String, and with Option Strict off it is added as a number, not
-        ' concatenated.
         Recom_mem.Text = Cplayers * 50 + Plugs * 26 + reserved
     End Sub
 
@@ -23,7 +21,7 @@ Public Class Memory_form
     End Sub
 
     Private Sub Plugins_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Plugins.TextChanged
-        Dim reserved As String = 200
+        Dim reserved As Integer = 200
         Dim Cplayers As Integer = Val(Players.Text)
         Dim Plugs As Integer = Val(Plugins.Text)
         Recom_mem.Text = Cplayers * 50 + Plugs * 26 + reserved
@@ -41,7 +39,7 @@ Public Class Memory_form
     ''' This replaces the designer's "1050" with the computed value.
     ''' </summary>
     Private Sub Memory_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim reserved As String = 200
+        Dim reserved As Integer = 200
         Dim Cplayers As Integer = Val(Players.Text)
         Dim Plugs As Integer = Val(Plugins.Text)
         Recom_mem.Text = Cplayers * 50 + Plugs * 26 + reserved
