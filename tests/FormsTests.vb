@@ -1,5 +1,5 @@
 ''' <summary>
-''' The memory, whitelist, operator and input jobs, through the main window and the dialogs it opens.
+''' The memory, whitelist, operator and input settings, through the main window and the dialogs it opens.
 ''' </summary>
 <Collection("UI")>
 Public Class FormsTests
